@@ -1,0 +1,4 @@
+Partial Public Class vbLauncher
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class
