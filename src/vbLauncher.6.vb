@@ -166,7 +166,7 @@ Partial Public Class vbLauncher
 
     Public Sub SERIALE_Invia_DMX()
         ' No reply is expected to DMX, so any input is simply discarded.
-        commPORT.ReadExisting()
+        If commPORT.BytesToRead > 0 Then commPORT.ReadExisting()
         Array.Clear(SERIAL_DATA_Buffer_TX, 0, SERIAL_DATA_Buffer_TX.Length)
         SERIAL_DATA_Buffer_TX(0) = 0
         ' A DMX frame is start code 0 followed by 512 channel bytes, 513 bytes in all.
@@ -428,7 +428,7 @@ Partial Public Class vbLauncher
 
         ' Input still pending from an earlier exchange is discarded first, so a late reply is
         ' never taken as the answer to this request.
-        commPORT.ReadExisting()
+        If commPORT.BytesToRead > 0 Then commPORT.ReadExisting()
 
         ' A 1 ms break marks the start of every frame, DMX and fixture packets alike.
         commPORT.BreakState = True
@@ -554,7 +554,7 @@ Partial Public Class vbLauncher
         SERIAL_DATA_Buffer_TX(AFR_EXG_Data_LEN + 15) = SERIAL_High_CHECK
 
 
-        commPORT.ReadExisting()
+        If commPORT.BytesToRead > 0 Then commPORT.ReadExisting()
 
         commPORT.BreakState = True
         System.Threading.Thread.Sleep(1)

@@ -97,59 +97,21 @@ Partial Public Class vbLauncher
 
 #Region "COMUNICAZIONI SINCRONE (VARIABILI SCAMBIATE TRA LAUNCHER E TELECOMANDI)"
     'start scan command
-    ''' <summary>
-    ''' To join an L/H pair, widen it first, as in CInt(H) &lt;&lt; 8 Or L; for H=1, L=16 that gives
-    ''' 272. A Byte shifted by 8 keeps its value, because VB masks the shift count to 0..7 for Byte.
-    ''' </summary>
-    Public AFS_H_Version As Byte '(4) Fixture Versione program HIGH
-    Public AFS_H_Fix_ID As Byte '(6) Fixture ID - Alta
 
     'Answer Fixture Settings
-    ''' <summary>
-    ''' The ID, firmware and product pairs below also use H*256+L; for H=0, L=5 that gives 5.
-    ''' </summary>
-    Public ATS_H_Fix_ID As Byte '(12) Fixture ID - Alta
-    Public ATS_H_Fix_VERS As Byte '(14) Fixture firmware vers alta
-    Public ATS_H_Fix_PROD As Byte '(16) Fixture product code high
 
     'Answer Fixture Remote
     'Start Fixture REMOTE_Fixture_SCOMMAND
-    Public AFR_H_Version As Byte '(24) Fixture Versione program HIGH
-    Public AFR_H_Fix_ID As Byte '(26) Fixture ID - Alta
     'Riservato per dati scambiati
-    Public AFR_EXG_Data_LEN As Byte '(30) Lunghezza Data
-    Public AFR_EXG_Data_TYP As Byte '(31) Tipo Data
-    Public AFR_EXG_Data_FLG As Byte '(32) Flags Data
-    ''' <summary>
-    ''' This buffer is Nothing until ReDim, so offset plus length must stay inside the size it is
-    ''' given.
-    ''' </summary>
-    Public AFR_EXG_Data_BUF() As Byte '(32 bytes)Data EXG
 
     'Start Fixture with TimeOut
-    Public ATR_H_Fix_ID As Byte '(2) Fixture ID - Alta
-    Public ATR_H_Fix_VERS As Byte '(4) Fixture firmware vers alta
-    Public ATR_H_Fix_PROD As Byte '(6) Fixture product code high
-    Public ATR_H_Fix_DMX As Byte '(8) Fixture timeout DMX Alta
 
     'Riservato
-    Public ATR_EXG_Data_LEN As Byte '( 11) Lunghezza Data
-    Public ATR_EXG_Data_TYP As Byte '( 12) Tipo Data
-    Public ATR_EXG_Data_FLG As Byte '( 13) Flags Data
-    ''' <summary>
-    ''' This buffer also needs ReDim before use.
-    ''' </summary>
-    Public ATR_EXG_Data_BUF() As Byte '( 7 bytes)Data
 
     'IMMAGINI a MATRICE
-    Public ATR_7SEG_02 As Byte
-    Public ATR_7SEG_03 As Byte
-    Public ATR_7SEG_04 As Byte
     'Contatore di luminosità pixel led display LCD
     'indice address figura
-    Public ATR_LCD_Index As Byte
     'data address + n byte
-    Public ATR_LCD_Data() As Byte '( 7 bytes per pacchetto )
 
 #End Region
 
