@@ -87,9 +87,7 @@ Public Class LauncherTests
         TestRig.MakeSpotDatabase()
         Using rig As New TestRig("3:4660:0x0123")
             rig.Launch()
-            rig.Form.REMOTE_Fixture_ID = 3
-            rig.Form.radTile_FIX.PerformClick()
-            rig.Tick()
+            rig.Remote(3)
             Assert.Equal(Shown(rig.Form, "0000"), Digits(rig.Form))
 
             rig.Press(Keys.R)
@@ -119,9 +117,7 @@ Public Class LauncherTests
         TestRig.MakeSpotDatabase()
         Using rig As New TestRig("3:4660:0x0123")
             rig.Launch()
-            rig.Form.REMOTE_Fixture_ID = 3
-            rig.Form.radTile_FIX.PerformClick()
-            rig.Tick()
+            rig.Remote(3)
             Assert.False(rig.Form.ctrlDISPLAY.Get(2))
             Assert.Equal("Spot 60", rig.Form.lblFIX_Name.Text)
             rig.Form.REMOTE_Fixture_ID = 4
@@ -220,9 +216,7 @@ Public Class LauncherTests
         TestRig.MakeSpotDatabase()
         Using rig As New TestRig("3:4660:0x0123", "7:4661:0x0100")
             rig.Launch()
-            rig.Form.REMOTE_Fixture_ID = 3
-            rig.Form.radTile_FIX.PerformClick()
-            rig.Tick()
+            rig.Remote(3)
             Assert.Equal({"Spot 60", "4660", "Acme", "16", "v.123"},
                          {rig.Form.lblFIX_Name.Text, rig.Form.lblFIX_PID.Text, rig.Form.lblFIX_Brand.Text, rig.Form.lblFIX_Channel.Text, rig.Form.lblFIX_Version.Text})
             Assert.Equal({"Mode DMX", "Mode ARTnet"}, rig.Form.listModality.Items.Cast(Of String)())
@@ -230,9 +224,7 @@ Public Class LauncherTests
             Assert.Equal("http://acme.example/spot.pdf", rig.Form.btnLINK_Man.Tag)
             Assert.False(rig.Form.btnLINK_Web.Enabled)
 
-            rig.Form.REMOTE_Fixture_ID = 7
-            rig.Form.radTile_FIX.PerformClick()
-            rig.Tick()
+            rig.Remote(7)
             Assert.Equal("", rig.Form.lblFIX_Name.Text)
             Assert.Empty(rig.Form.listModality.Items)
             Assert.False(rig.Form.btnLINK_Man.Enabled)

@@ -66,6 +66,13 @@ Friend NotInheritable Class TestRig
         Next
     End Sub
 
+    ''' <summary>Opens Fixture Remote on a fixture ID and runs one exchange with it.</summary>
+    Public Sub Remote(id As UShort)
+        Form.REMOTE_Fixture_ID = id
+        Form.radTile_FIX.PerformClick()
+        Tick()
+    End Sub
+
     Public Sub Press(key As Keys)
         Run(Form, "vbLauncher_KeyDown", Form, New KeyEventArgs(key))
         Tick()
