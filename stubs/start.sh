@@ -4,7 +4,8 @@
 #  - socat makes a pty pair: one end for the program, one for the device stand-in;
 #  - stubs/device (built here if needed) plays the interface and the fixtures given here;
 #  - PRIBETIX_PNP_ENTITIES tells the System.Management stand-in (stubs/Management.vb) that an
-#    FTDI "USB Serial Port (<program's pty>)" is present.
+#    FTDI "USB Serial Port (<program's pty>)" is present;
+#  - stubs/xdg-open, last on the program's PATH, prints "OPEN <target>" for each link it opens.
 # The caller provides the display (DISPLAY, or run this under xvfb-run).
 #
 # Usage: stubs/start.sh [ID:PRODUCT:VERSION ...]      e.g. stubs/start.sh 3:4660:0x0123 7:4661:0x0100
@@ -69,7 +70,7 @@ start_device() {
 export PRIBETIX_PNP_ENTITIES="FTDIBUS\\VID_0403+PID_6015+A1B2C3D4A\\0000|USB Serial Port ($RUN/ttyPROG)"
 cd "$(dirname "$EXE")"
 [ -z "${PRIBETIX_DEVICE_DELAY:-}" ] && start_device "$@"
-LD_PRELOAD=$SHIM MONO_IOMAP=all mono "$EXE" &
+PATH=$PATH:$STUBS LD_PRELOAD=$SHIM MONO_IOMAP=all mono "$EXE" &
 PROGRAM_PID=$!
 if [ -n "${PRIBETIX_DEVICE_DELAY:-}" ]; then sleep "$PRIBETIX_DEVICE_DELAY"; start_device "$@"; fi
 wait "$PROGRAM_PID"

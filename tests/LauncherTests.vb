@@ -212,17 +212,23 @@ Public Class LauncherTests
     End Sub
 
     <Fact>
-    Public Sub FixtureInfo_FromTheDatabase_AndEmptyForAnUnknownProductCode()
-        TestRig.MakeSpotDatabase()
-        Using rig As New TestRig("3:4660:0x0123", "7:4661:0x0100")
+    Public Sub FixtureInfo_FromTheDatabase_LinkButtonsOpenTheirLinks_EmptyForAnUnknownProductCode()
+        TestRig.MakeDatabase(New Object() {4660, "Spot 60", "Acme", 16, True, False, True, "http://acme.example/spot.pdf", ""},
+                             New Object() {4662, "Wash 8", "Acme", 8, False, False, False, "", "http://acme.example/wash"})
+        Using rig As New TestRig("3:4660:0x0123", "5:4662:0x0100", "7:4661:0x0100")
             rig.Launch()
             rig.Remote(3)
             Assert.Equal({"Spot 60", "4660", "Acme", "16", "v.123"},
                          {rig.Form.lblFIX_Name.Text, rig.Form.lblFIX_PID.Text, rig.Form.lblFIX_Brand.Text, rig.Form.lblFIX_Channel.Text, rig.Form.lblFIX_Version.Text})
             Assert.Equal({"Mode DMX", "Mode ARTnet"}, rig.Form.listModality.Items.Cast(Of String)())
-            Assert.True(rig.Form.btnLINK_Man.Enabled)
-            Assert.Equal("http://acme.example/spot.pdf", rig.Form.btnLINK_Man.Tag)
             Assert.False(rig.Form.btnLINK_Web.Enabled)
+            rig.Form.btnLINK_Man.PerformClick()
+            Assert.Equal({"http://acme.example/spot.pdf"}, rig.Opened(1))
+
+            rig.Remote(5)
+            Assert.False(rig.Form.btnLINK_Man.Enabled)
+            rig.Form.btnLINK_Web.PerformClick()
+            Assert.Equal({"http://acme.example/spot.pdf", "http://acme.example/wash"}, rig.Opened(2))
 
             rig.Remote(7)
             Assert.Equal("", rig.Form.lblFIX_Name.Text)
@@ -232,22 +238,41 @@ Public Class LauncherTests
     End Sub
 
     <Fact>
-    Public Sub ServiceLinks_ShowUpToThreeRows_SkypeMarked_EmptySkipped()
-        TestRig.MakeDatabase(New Object() {1, "http://service.example", "WEB"}, New Object() {2, "", "WEB"},
-                         New Object() {3, "acme.help", "SKYPE"}, New Object() {4, "help@acme.example", "ADDRESS"})
+    Public Sub ServiceLinks_ShowUpToThreeRows_OpenWebAndMail_SkypeMarked_EmptySkipped()
+        TestRig.MakeDatabase(New Object() {1, "http://service.example", "WEB"}, New Object() {2, "acme.help", "SKYPE"},
+                             New Object() {3, "help@acme.example", "ADDRESS"}, New Object() {4, "http://more.example", "WEB"})
         Using rig As New TestRig()
             rig.Launch()
             rig.Form.radTile_SERVICE.PerformClick()
             Dim links As LinkLabel() = rig.Form.layoutLINKS.Controls.Cast(Of LinkLabel)().ToArray()
-            Assert.Equal({"http://service.example", "SKYPE Call: acme.help"}, links.Select(Function(l) l.Text))
+            Assert.Equal({"http://service.example", "SKYPE Call: acme.help", "help@acme.example"}, links.Select(Function(l) l.Text))
             Assert.Equal("WEB", links(0).Tag)
-            TestRig.Run(rig.Form, "labelLink_Click", links(0), EventArgs.Empty)
+            TestRig.Run(links(0), "OnClick", EventArgs.Empty)
+            Assert.Equal({"http://service.example"}, rig.Opened(1))
+            TestRig.Run(links(1), "OnClick", EventArgs.Empty)
+            TestRig.Run(links(2), "OnClick", EventArgs.Empty)
+            Assert.Equal({"http://service.example", "mailto:help@acme.example"}, rig.Opened(2))
         End Using
-        TestRig.MakeDatabase()
+        TestRig.MakeDatabase(New Object() {1, "", "WEB"})
         Using rig As New TestRig()
             rig.Launch()
             rig.Form.radTile_SERVICE.PerformClick()
             Assert.Empty(rig.Form.layoutLINKS.Controls)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DownloadPictures_EachOpensItsOwnLink()
+        TestRig.MakeSpotDatabase()
+        Using rig As New TestRig()
+            rig.Launch()
+            rig.Form.radTile_DOWNLOADS.PerformClick()
+            Dim pictures As PictureBox() = {rig.Form.pictLink_1, rig.Form.pictLink_2, rig.Form.pictLink_3}
+            For Each picture As PictureBox In pictures
+                TestRig.Run(picture, "OnClick", EventArgs.Empty)
+                rig.Opened(Array.IndexOf(pictures, picture) + 1)
+            Next
+            Assert.Equal(pictures.Select(Function(p) p.Tag.ToString), rig.Opened(3))
         End Using
     End Sub
 

@@ -15,23 +15,25 @@ Friend NotInheritable Class TestRig
     Public ReadOnly AppPath As String
     Public Form As vbLauncher
     Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "pribetix-test-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly Socat As Process
-    Private Device As Process
+    Private ReadOnly Socat As System.Diagnostics.Process
+    Private Device As System.Diagnostics.Process
     Private Holder As FileStream
     Private ReadOnly Output As New List(Of String)
+    Private ReadOnly OpenedPath As String = Path.Combine(Dir, "opened")
+    Private ReadOnly SavedPath As String = Environment.GetEnvironmentVariable("PATH")
 
     ''' <summary>Fixtures as the device takes them, e.g. "3:4660:0x0123"; none starts no device.</summary>
     Public Sub New(ParamArray fixtures() As String)
         Directory.CreateDirectory(Dir)
         DevicePath = Path.Combine(Dir, "dev")
         AppPath = Path.Combine(Dir, "app")
-        Socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & DevicePath & " pty,raw,echo=0,link=" & AppPath) With {.UseShellExecute = False})
+        Socat = System.Diagnostics.Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & DevicePath & " pty,raw,echo=0,link=" & AppPath) With {.UseShellExecute = False})
         WaitUntil(Function() File.Exists(DevicePath) AndAlso File.Exists(AppPath))
         If fixtures.Length > 0 Then
             Dim info As New ProcessStartInfo("mono", Path.Combine(Root, "stubs", "device", "bin", "PribeTixDevice.exe") & " " & DevicePath & " " & String.Join(" ", fixtures))
             info.UseShellExecute = False
             info.RedirectStandardOutput = True
-            Device = Process.Start(info)
+            Device = System.Diagnostics.Process.Start(info)
             AddHandler Device.OutputDataReceived, Sub(s, e)
                                                       If e.Data Is Nothing Then Return
                                                       SyncLock Output
@@ -44,6 +46,9 @@ Friend NotInheritable Class TestRig
             ' Without a device the test holds the device's end, so that socat keeps the pair open.
             Holder = New FileStream(DevicePath, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
         End If
+        ' The program's links go to the recording opener tests/xdg-open.
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(Root, "tests") & ":" & SavedPath)
+        Environment.SetEnvironmentVariable("PRIBETIX_TEST_OPENED", OpenedPath)
         Environment.SetEnvironmentVariable("PRIBETIX_PNP_ENTITIES", "FTDIBUS\VID_0403+PID_6015+TEST\0000|USB Serial Port (" & AppPath & ")")
     End Sub
 
@@ -91,6 +96,12 @@ Friend NotInheritable Class TestRig
         End SyncLock
     End Function
 
+    ''' <summary>What the program handed to the opener, once there are that many (within 3 s).</summary>
+    Public Function Opened(count As Integer) As String()
+        WaitUntil(Function() File.Exists(OpenedPath) AndAlso File.ReadAllLines(OpenedPath).Length >= count)
+        Return If(File.Exists(OpenedPath), File.ReadAllLines(OpenedPath), New String() {})
+    End Function
+
     Private Sub StopDevice()
         If Device IsNot Nothing AndAlso Not Device.HasExited Then Device.Kill() : Device.WaitForExit()
     End Sub
@@ -111,6 +122,7 @@ Friend NotInheritable Class TestRig
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.SetEnvironmentVariable("PRIBETIX_PNP_ENTITIES", Nothing)
+        Environment.SetEnvironmentVariable("PATH", SavedPath)
         If Form IsNot Nothing Then
             Form.timer50MS.Enabled = False
             If Form.commPORT.IsOpen Then Form.commPORT.Close()
