@@ -268,9 +268,9 @@ Public Class LauncherTests
             rig.Launch()
             rig.Form.radTile_DOWNLOADS.PerformClick()
             Dim pictures As PictureBox() = {rig.Form.pictLink_1, rig.Form.pictLink_2, rig.Form.pictLink_3}
-            For Each picture As PictureBox In pictures
-                TestRig.Run(picture, "OnClick", EventArgs.Empty)
-                rig.Opened(Array.IndexOf(pictures, picture) + 1)
+            For i As Integer = 0 To pictures.Length - 1
+                TestRig.Run(pictures(i), "OnClick", EventArgs.Empty)
+                rig.Opened(i + 1)
             Next
             Assert.Equal(pictures.Select(Function(p) p.Tag.ToString), rig.Opened(3))
         End Using
