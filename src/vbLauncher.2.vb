@@ -268,8 +268,12 @@ Partial Public Class vbLauncher
 
         ' The query matches PnP entities whose name contains "(COM" followed by a digit.
         Dim searcher = New ManagementObjectSearcher("root\cimv2", "SELECT * FROM Win32_PnPEntity WHERE Name LIKE '%(COM[0-9]%'")
+        Dim ports As ManagementObjectCollection = searcher.Get()
+        ' An error in the loop, such as a port that is in use or denied when it is opened, ends the
+        ' search at FineRicerca: the port is not marked open, and the retry message below is shown.
+        On Error GoTo FineRicerca
 
-        For Each port As ManagementObject In searcher.Get()
+        For Each port As ManagementObject In ports
             ' Only devices whose DeviceID contains this string are used. Each match reconfigures
             ' the same commPORT, so the last match wins.
             If port("DeviceID").ToString.Contains("FTDIBUS\VID_0403+PID_6015") Then
@@ -306,6 +310,8 @@ Partial Public Class vbLauncher
 
             End If
         Next
+FineRicerca:
+        ports.Dispose()
         searcher.Dispose()
 
         ' The message tells the user to press F5. The F5 handler retries only while

@@ -215,7 +215,7 @@ Partial Public Class vbLauncher
             Me.panelDisplay_Char3.Width = Me.panel_Display_LCD.Width / 4
             Me.panelDisplay_Char3.Height = Me.panel_Display_LCD.Height
             Me.panelDisplay_Char4.Width = Me.panel_Display_LCD.Width / 4
-            Me.panelDisplay_Char4.Height = Me.panel_Display_SEG.Height
+            Me.panelDisplay_Char4.Height = Me.panel_Display_LCD.Height
             Me.panelDisplay_Char1.Top = 0
             Me.panelDisplay_Char2.Top = 0
             Me.panelDisplay_Char3.Top = 0
@@ -318,7 +318,8 @@ Partial Public Class vbLauncher
                 Dim currentContext As BufferedGraphicsContext = BufferedGraphicsManager.Current
                 ' Drawing goes to CreateGraphics through a buffer, not to the Paint event's
                 ' Graphics. A Paint just repeats the full redraw in one Render, without flicker.
-                Dim bGraph As BufferedGraphics = currentContext.Allocate(Me.panelDisplay_Char1.CreateGraphics(), _
+                Dim panelGraph As Graphics = Me.panelDisplay_Char1.CreateGraphics()
+                Dim bGraph As BufferedGraphics = currentContext.Allocate(panelGraph, _
                                                                      Me.panelDisplay_Char1.DisplayRectangle)
                 bGraph.Graphics.SmoothingMode = SmoothingMode.HighSpeed
 
@@ -387,6 +388,7 @@ Partial Public Class vbLauncher
 
                 bGraph.Render()
                 bGraph.Dispose()
+                panelGraph.Dispose()
                 currentContext.Dispose()
             End If
     End Sub
@@ -399,7 +401,8 @@ Partial Public Class vbLauncher
             If Not ctrlSYSTEM.Get(0) AndAlso Not ctrlSYSTEM.Get(1) Then
 
                 Dim currentContext As BufferedGraphicsContext = BufferedGraphicsManager.Current
-                Dim bGraph As BufferedGraphics = currentContext.Allocate(Me.panelDisplay_Char2.CreateGraphics(), _
+                Dim panelGraph As Graphics = Me.panelDisplay_Char2.CreateGraphics()
+                Dim bGraph As BufferedGraphics = currentContext.Allocate(panelGraph, _
                                                                      Me.panelDisplay_Char2.DisplayRectangle)
                 bGraph.Graphics.SmoothingMode = SmoothingMode.HighSpeed
 
@@ -457,6 +460,7 @@ Partial Public Class vbLauncher
 
                 bGraph.Render()
                 bGraph.Dispose()
+                panelGraph.Dispose()
                 currentContext.Dispose()
             End If
     End Sub

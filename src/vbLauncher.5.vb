@@ -20,7 +20,8 @@ Partial Public Class vbLauncher
         If ctrlSYSTEM.Get(0) = True Then Exit Sub
         If ctrlSYSTEM.Get(1) = True Then Exit Sub
         Dim currentContext As BufferedGraphicsContext = BufferedGraphicsManager.Current
-        Dim myBuffer As BufferedGraphics = currentContext.Allocate(panelDisplay_Char3.CreateGraphics(), panelDisplay_Char3.DisplayRectangle)
+        Dim myGraphics As Graphics = panelDisplay_Char3.CreateGraphics()
+        Dim myBuffer As BufferedGraphics = currentContext.Allocate(myGraphics, panelDisplay_Char3.DisplayRectangle)
         myBuffer.Graphics.SmoothingMode = Drawing2D.SmoothingMode.HighSpeed
 
         'sfondo
@@ -75,6 +76,7 @@ Partial Public Class vbLauncher
 
         myBuffer.Render()
         myBuffer.Dispose()
+        myGraphics.Dispose()
         currentContext.Dispose()
     End Sub
 
@@ -95,7 +97,8 @@ Partial Public Class vbLauncher
         If ctrlSYSTEM.Get(0) = True Then Exit Sub
         If ctrlSYSTEM.Get(1) = True Then Exit Sub
         Dim currentContext As BufferedGraphicsContext = BufferedGraphicsManager.Current
-        Dim myBuffer As BufferedGraphics = currentContext.Allocate(panelDisplay_Char4.CreateGraphics(), panelDisplay_Char4.DisplayRectangle)
+        Dim myGraphics As Graphics = panelDisplay_Char4.CreateGraphics()
+        Dim myBuffer As BufferedGraphics = currentContext.Allocate(myGraphics, panelDisplay_Char4.DisplayRectangle)
         myBuffer.Graphics.SmoothingMode = Drawing2D.SmoothingMode.HighSpeed
 
         'sfondo
@@ -141,6 +144,7 @@ Partial Public Class vbLauncher
 
         myBuffer.Render()
         myBuffer.Dispose()
+        myGraphics.Dispose()
         currentContext.Dispose()
     End Sub
 
@@ -181,7 +185,8 @@ Partial Public Class vbLauncher
 
 
         Dim currentContext As BufferedGraphicsContext = BufferedGraphicsManager.Current
-        Dim myBuffer As BufferedGraphics = currentContext.Allocate(panel_Display_LCD.CreateGraphics(), panel_Display_LCD.DisplayRectangle)
+        Dim myGraphics As Graphics = panel_Display_LCD.CreateGraphics()
+        Dim myBuffer As BufferedGraphics = currentContext.Allocate(myGraphics, panel_Display_LCD.DisplayRectangle)
         myBuffer.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
         myBuffer.Graphics.PixelOffsetMode = Drawing2D.PixelOffsetMode.Default
         Dim _intensità As Integer = 100
@@ -258,6 +263,7 @@ Partial Public Class vbLauncher
 
         myBuffer.Render()
         myBuffer.Dispose()
+        myGraphics.Dispose()
         currentContext.Dispose()
     End Sub
 

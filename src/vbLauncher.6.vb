@@ -705,7 +705,7 @@ Partial Public Class vbLauncher
 
 
     Public Sub ACCESS_ChiudiConnessione()
-        If ACCESS_Connection.State = ConnectionState.Open Then
+        If ACCESS_Connection IsNot Nothing AndAlso ACCESS_Connection.State = ConnectionState.Open Then
             ACCESS_Connection.Close()
         End If
         If ACCESS_Connection IsNot Nothing Then

@@ -27,7 +27,7 @@ Namespace Global.System.Management
     End Class
 
     Public Class ManagementObjectCollection
-        Implements IEnumerable
+        Implements IEnumerable, IDisposable
 
         Private ReadOnly _items As List(Of ManagementObject)
 
@@ -38,6 +38,10 @@ Namespace Global.System.Management
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _items.GetEnumerator()
         End Function
+
+        ' Holds no WMI resources here: nothing to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObjectSearcher
