@@ -44,12 +44,12 @@ Public Class LauncherTests
         ' A listed port that fails to open (here a plain file) leaves the retry message; F5 retries.
         Using rig As New TestRig("3:4660:0x0123")
             Dim busy As String = Path.GetTempFileName()
-            Environment.SetEnvironmentVariable("PRIBETIX_PNP_ENTITIES", "FTDIBUS\VID_0403+PID_6015+TEST\0000|USB Serial Port (" & busy & ")")
+            TestRig.ListPort(busy)
             rig.Launch()
             File.Delete(busy)
             Assert.False(rig.Form.SERIAL_Port_Open)
             Assert.Equal("Connessione fallita", rig.Form.radAlert.CaptionText)
-            Environment.SetEnvironmentVariable("PRIBETIX_PNP_ENTITIES", "FTDIBUS\VID_0403+PID_6015+TEST\0000|USB Serial Port (" & rig.AppPath & ")")
+            TestRig.ListPort(rig.AppPath)
             TestRig.Run(rig.Form, "vbLauncher_KeyDown", rig.Form, New KeyEventArgs(Keys.F5))
             Assert.True(rig.Form.SERIAL_Port_Open)
         End Using

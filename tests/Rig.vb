@@ -49,7 +49,12 @@ Friend NotInheritable Class TestRig
         ' The program's links go to the recording opener tests/xdg-open.
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Root, "tests") & ":" & SavedPath)
         Environment.SetEnvironmentVariable("PRIBETIX_TEST_OPENED", OpenedPath)
-        Environment.SetEnvironmentVariable("PRIBETIX_PNP_ENTITIES", "FTDIBUS\VID_0403+PID_6015+TEST\0000|USB Serial Port (" & AppPath & ")")
+        ListPort(AppPath)
+    End Sub
+
+    ''' <summary>Sets the WMI setting to list one FTDI interface whose serial port is the given path.</summary>
+    Public Shared Sub ListPort(port As String)
+        Environment.SetEnvironmentVariable("PRIBETIX_PNP_ENTITIES", "FTDIBUS\VID_0403+PID_6015+TEST\0000|USB Serial Port (" & port & ")")
     End Sub
 
     ''' <summary>A launcher as the program makes it, shown, started as its service timer starts it,
