@@ -177,7 +177,7 @@ Partial Public Class vbLauncher
         ' Back button
         backButton = New RadButtonElement()
         backButton.StretchHorizontally = False
-        backButton.Margin = New Padding(40, 0, TIME_DISPLAY_ON, 0)
+        backButton.Margin = New Padding(40, 0, 10, 0)
         AddHandler backButton.Click, AddressOf backButton_Click
         backButton.Visibility = ElementVisibility.Hidden
         headerContainer.Children.Add(backButton)
@@ -596,7 +596,7 @@ FineTasto:
 
         ' The page slides from offset 0 to minus the panorama width. The frame count is 8000 /
         ' form width, so a 642-pixel form gives Fix(12.46) = 12 frames.
-        Dim settings As New AnimatedPropertySetting(RadElement.PositionOffsetProperty, SizeF.Empty, New SizeF(-radPanorama.Width, 0), CInt(Fix(8000 / Me.Width)), TIME_DISPLAY_ON)
+        Dim settings As New AnimatedPropertySetting(RadElement.PositionOffsetProperty, SizeF.Empty, New SizeF(-radPanorama.Width, 0), CInt(Fix(8000 / Me.Width)), 10)
         AddHandler settings.AnimationFinished, AddressOf OnExampleClosed
         settings.ApplyValue(examplePage)
 

@@ -18,7 +18,7 @@ Partial Public Class vbLauncher
         ' Counter 5 with blank digits means the display stays dark for 5 ticks before the first
         ' code appears.
         COMM_Timeout_Fix_MISS = 0
-        COMM_cntTIME_Display = 5
+        COMM_cntTIME_Display = TIME_DISPLAY_OFF
         DISP_ResetDisplaySEG()
         DISP_ResetDisplayLCD()
         ' Bit 2 starts the blinking. Clearing bits 3 and 5 makes the ID code the first one shown.
@@ -235,9 +235,10 @@ Partial Public Class vbLauncher
     End Sub
 
     ''' <summary>
-    ''' Runs once per tick. With ctrlDISPLAY bit 2 set, bit 4 alternates between a blank phase of 5
-    ''' ticks and a lit phase of TIME_DISPLAY_ON ticks, so the ID code blinks 10 on and 5 off.
-    ''' Digits are only written to tmp_Show_Cifra here, and the changed ones are redrawn at the end.
+    ''' Runs once per tick. With ctrlDISPLAY bit 2 set, bit 4 alternates between a blank phase of
+    ''' TIME_DISPLAY_OFF ticks and a lit phase of TIME_DISPLAY_ON ticks, so the ID code blinks 10 on
+    ''' and 5 off. Digits are only written to tmp_Show_Cifra here, and the changed ones are redrawn
+    ''' at the end.
     ''' </summary>
     Public Sub GESTIONE_DisplayCHAR()
         If ctrlDISPLAY.Get(2) Then  ' RICHIESTA FISSO SIGLA
@@ -249,7 +250,7 @@ Partial Public Class vbLauncher
             If COMM_cntTIME_Display = 0 Then
                 If ctrlDISPLAY.Get(4) Then
                     ctrlDISPLAY.Set(4, False)
-                    COMM_cntTIME_Display = 5
+                    COMM_cntTIME_Display = TIME_DISPLAY_OFF
                     tmp_Show_Cifra(0) = 0
                     tmp_Show_Cifra(1) = 0
                     tmp_Show_Cifra(2) = 0
@@ -282,7 +283,7 @@ Partial Public Class vbLauncher
                             ' lit branch again without blanking. The version code stays lit and is
                             ' rewritten every 5 ticks instead of blinking.
                             ctrlDISPLAY.Set(4, False)
-                            COMM_cntTIME_Display = 5
+                            COMM_cntTIME_Display = TIME_DISPLAY_OFF
                         End If
                     End If
                 End If

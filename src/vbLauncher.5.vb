@@ -374,7 +374,7 @@ Partial Public Class vbLauncher
                 ShowMessage("Connessione fallita", "Non è stato possibile connettersi con il dispositivo TALTEVEX. Premere F5 per riprovare.")
                 Exit Sub
             End If
-            COMM_cntTIME_Display = 5
+            COMM_cntTIME_Display = TIME_DISPLAY_OFF
             ctrlDISPLAY.Set(2, True)
             ctrlDISPLAY.Set(3, True)
             ctrlDISPLAY.Set(5, False)
@@ -395,7 +395,7 @@ Partial Public Class vbLauncher
             cmbFIX_List.Items.Clear()
             cmbFIX_List.Enabled = False
         ElseIf btnSCAN.Text = "STOP SCAN" Then 'STRING LINGUA INGLESE
-            COMM_cntTIME_Display = 5
+            COMM_cntTIME_Display = TIME_DISPLAY_OFF
             ctrlDISPLAY.Set(2, True)
             ctrlDISPLAY.Set(3, False)
             ctrlDISPLAY.Set(5, False)
@@ -432,7 +432,7 @@ Partial Public Class vbLauncher
         lblTrack_07.Text = (radHScroll.Value * 12 + 7).ToString
         lblTrack_08.Text = (radHScroll.Value * 12 + 8).ToString
         lblTrack_09.Text = (radHScroll.Value * 12 + 9).ToString
-        lblTrack_10.Text = (radHScroll.Value * 12 + TIME_DISPLAY_ON).ToString
+        lblTrack_10.Text = (radHScroll.Value * 12 + 10).ToString
         lblTrack_11.Text = (radHScroll.Value * 12 + 11).ToString
         lblTrack_12.Text = (radHScroll.Value * 12 + 12).ToString
 
@@ -472,7 +472,7 @@ Partial Public Class vbLauncher
         If radHScroll.Value < 42 Then
             trackDMX_09.Value = DMX_Buffer(radHScroll.Value * 12 + 8)
             trackDMX_10.Value = DMX_Buffer(radHScroll.Value * 12 + 9)
-            trackDMX_11.Value = DMX_Buffer(radHScroll.Value * 12 + TIME_DISPLAY_ON)
+            trackDMX_11.Value = DMX_Buffer(radHScroll.Value * 12 + 10)
             trackDMX_12.Value = DMX_Buffer(radHScroll.Value * 12 + 11)
         End If
 
@@ -521,7 +521,7 @@ Partial Public Class vbLauncher
     End Sub
 
     Private Sub trackDMX_11_ValueChanged(sender As Object, e As System.EventArgs) Handles trackDMX_11.ValueChanged
-        DMX_Buffer(radHScroll.Value * 12 + TIME_DISPLAY_ON) = CByte(trackDMX_11.Value)
+        DMX_Buffer(radHScroll.Value * 12 + 10) = CByte(trackDMX_11.Value)
     End Sub
 
     Private Sub trackDMX_12_ValueChanged(sender As Object, e As System.EventArgs) Handles trackDMX_12.ValueChanged

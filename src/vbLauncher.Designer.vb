@@ -237,7 +237,7 @@ Partial Class vbLauncher
         Me.RadTileElement1.ImageAlignment = System.Drawing.ContentAlignment.BottomLeft
         Me.RadTileElement1.ImageLayout = System.Windows.Forms.ImageLayout.None
         Me.RadTileElement1.Name = "RadTileElement1"
-        Me.RadTileElement1.Padding = New System.Windows.Forms.Padding(15, 15, 15, TIME_DISPLAY_ON)
+        Me.RadTileElement1.Padding = New System.Windows.Forms.Padding(15, 15, 15, 10)
         Me.RadTileElement1.Row = 1
         Me.RadTileElement1.Text = "FIX Remoter"
         Me.RadTileElement1.TextAlignment = System.Drawing.ContentAlignment.TopLeft
@@ -266,7 +266,7 @@ Partial Class vbLauncher
         Me.RadTileElement3.ImageAlignment = System.Drawing.ContentAlignment.BottomLeft
         Me.RadTileElement3.ImageLayout = System.Windows.Forms.ImageLayout.None
         Me.RadTileElement3.Name = "RadTileElement3"
-        Me.RadTileElement3.Padding = New System.Windows.Forms.Padding(15, 15, 15, TIME_DISPLAY_ON)
+        Me.RadTileElement3.Padding = New System.Windows.Forms.Padding(15, 15, 15, 10)
         Me.RadTileElement3.Text = "Links"
         Me.RadTileElement3.TextAlignment = System.Drawing.ContentAlignment.TopLeft
         Me.RadTileElement3.TextImageRelation = System.Windows.Forms.TextImageRelation.TextAboveImage
@@ -609,7 +609,7 @@ Partial Class vbLauncher
         Me.lblFIX_Version.Location = New System.Drawing.Point(6, 140)
         Me.lblFIX_Version.Name = "lblFIX_Version"
         Me.lblFIX_Version.Size = New System.Drawing.Size(104, 20)
-        Me.lblFIX_Version.TabIndex = TIME_DISPLAY_ON
+        Me.lblFIX_Version.TabIndex = 10
         Me.lblFIX_Version.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label3
@@ -1022,7 +1022,7 @@ Partial Class vbLauncher
         Me.GTrackBar16.TickOffset = 15
         Me.GTrackBar16.TickThickness = 1.0!
         Me.GTrackBar16.TickType = gTrackBar.gTrackBar.eTickType.Edge_Both
-        Me.GTrackBar16.TickWidth = TIME_DISPLAY_ON
+        Me.GTrackBar16.TickWidth = 10
         Me.GTrackBar16.Value = 0
         Me.GTrackBar16.ValueAdjusted = 0.0!
         Me.GTrackBar16.ValueBox = gTrackBar.gTrackBar.eValueBox.Right
@@ -1081,7 +1081,7 @@ Partial Class vbLauncher
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 8.333333!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 8.333333!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 8.333333!))
-        Me.TableLayoutPanel2.Controls.Add(Me.lblTrack_11, TIME_DISPLAY_ON, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblTrack_11, 10, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.lblTrack_10, 9, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.lblTrack_09, 8, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.lblTrack_08, 7, 0)
@@ -1095,7 +1095,7 @@ Partial Class vbLauncher
         Me.TableLayoutPanel2.Controls.Add(Me.trackDMX_12, 11, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.trackDMX_02, 1, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.trackDMX_03, 2, 1)
-        Me.TableLayoutPanel2.Controls.Add(Me.trackDMX_11, TIME_DISPLAY_ON, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.trackDMX_11, 10, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.trackDMX_04, 3, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.trackDMX_05, 4, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.trackDMX_10, 9, 1)
@@ -2010,7 +2010,7 @@ Partial Class vbLauncher
         Me.radTile_FIX.BackColor = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(197, Byte), Integer))
         Me.radTile_FIX.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(166, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(197, Byte), Integer))
         Me.radTile_FIX.BackgroundImage = Nothing
-        Me.radTile_FIX.BorderColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), TIME_DISPLAY_ON, CType(CType(255, Byte), Integer))
+        Me.radTile_FIX.BorderColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(10, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.radTile_FIX.BorderColor2 = System.Drawing.SystemColors.ControlDark
         Me.radTile_FIX.BorderColor3 = System.Drawing.SystemColors.ControlDark
         Me.radTile_FIX.BorderColor4 = System.Drawing.SystemColors.ControlDark
@@ -2022,7 +2022,7 @@ Partial Class vbLauncher
         Me.radTile_FIX.ImageAlignment = System.Drawing.ContentAlignment.BottomLeft
         Me.radTile_FIX.ImageLayout = System.Windows.Forms.ImageLayout.None
         Me.radTile_FIX.Name = "radTile_FIX"
-        Me.radTile_FIX.Padding = New System.Windows.Forms.Padding(15, 15, 15, TIME_DISPLAY_ON)
+        Me.radTile_FIX.Padding = New System.Windows.Forms.Padding(15, 15, 15, 10)
         Me.radTile_FIX.Text = "Fixture Remote"
         Me.radTile_FIX.TextAlignment = System.Drawing.ContentAlignment.TopLeft
         Me.radTile_FIX.TextImageRelation = System.Windows.Forms.TextImageRelation.TextAboveImage
@@ -2032,8 +2032,8 @@ Partial Class vbLauncher
         '
         Me.radTile_DMX.AccessibleDescription = "DMX Controller"
         Me.radTile_DMX.AccessibleName = "DMX Controller"
-        Me.radTile_DMX.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(125, Byte), Integer), TIME_DISPLAY_ON)
-        Me.radTile_DMX.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(125, Byte), Integer), TIME_DISPLAY_ON)
+        Me.radTile_DMX.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(10, Byte), Integer))
+        Me.radTile_DMX.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(10, Byte), Integer))
         Me.radTile_DMX.BorderColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(78, Byte), Integer))
         Me.radTile_DMX.CellPadding = New System.Windows.Forms.Padding(5)
         Me.radTile_DMX.Font = New System.Drawing.Font("Comic Sans MS", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -2041,7 +2041,7 @@ Partial Class vbLauncher
         Me.radTile_DMX.ImageAlignment = System.Drawing.ContentAlignment.BottomLeft
         Me.radTile_DMX.ImageLayout = System.Windows.Forms.ImageLayout.None
         Me.radTile_DMX.Name = "radTile_DMX"
-        Me.radTile_DMX.Padding = New System.Windows.Forms.Padding(15, 15, 15, TIME_DISPLAY_ON)
+        Me.radTile_DMX.Padding = New System.Windows.Forms.Padding(15, 15, 15, 10)
         Me.radTile_DMX.Row = 1
         Me.radTile_DMX.Text = "1-512 DMX Channels"
         Me.radTile_DMX.TextAlignment = System.Drawing.ContentAlignment.TopLeft
@@ -2064,7 +2064,7 @@ Partial Class vbLauncher
         Me.radTile_SERVICE.ImageAlignment = System.Drawing.ContentAlignment.BottomLeft
         Me.radTile_SERVICE.ImageLayout = System.Windows.Forms.ImageLayout.None
         Me.radTile_SERVICE.Name = "radTile_SERVICE"
-        Me.radTile_SERVICE.Padding = New System.Windows.Forms.Padding(15, 15, 15, TIME_DISPLAY_ON)
+        Me.radTile_SERVICE.Padding = New System.Windows.Forms.Padding(15, 15, 15, 10)
         Me.radTile_SERVICE.Row = 1
         Me.radTile_SERVICE.Text = "Service Links"
         Me.radTile_SERVICE.TextAlignment = System.Drawing.ContentAlignment.TopLeft
@@ -2086,7 +2086,7 @@ Partial Class vbLauncher
         Me.radTile_MAP.ImageAlignment = System.Drawing.ContentAlignment.BottomLeft
         Me.radTile_MAP.ImageLayout = System.Windows.Forms.ImageLayout.None
         Me.radTile_MAP.Name = "radTile_MAP"
-        Me.radTile_MAP.Padding = New System.Windows.Forms.Padding(15, 15, 15, TIME_DISPLAY_ON)
+        Me.radTile_MAP.Padding = New System.Windows.Forms.Padding(15, 15, 15, 10)
         Me.radTile_MAP.Text = "Fixture Select"
         Me.radTile_MAP.TextAlignment = System.Drawing.ContentAlignment.TopLeft
         Me.radTile_MAP.TextImageRelation = System.Windows.Forms.TextImageRelation.TextAboveImage
@@ -2106,7 +2106,7 @@ Partial Class vbLauncher
         Me.radTile_DOWNLOADS.ImageAlignment = System.Drawing.ContentAlignment.BottomLeft
         Me.radTile_DOWNLOADS.ImageLayout = System.Windows.Forms.ImageLayout.None
         Me.radTile_DOWNLOADS.Name = "radTile_DOWNLOADS"
-        Me.radTile_DOWNLOADS.Padding = New System.Windows.Forms.Padding(15, 15, 15, TIME_DISPLAY_ON)
+        Me.radTile_DOWNLOADS.Padding = New System.Windows.Forms.Padding(15, 15, 15, 10)
         Me.radTile_DOWNLOADS.Row = 1
         Me.radTile_DOWNLOADS.Text = "DMX512 Download Links"
         Me.radTile_DOWNLOADS.TextAlignment = System.Drawing.ContentAlignment.TopLeft
