@@ -136,15 +136,13 @@ Partial Public Class vbLauncher
         PrepareHeader()
         PrepareTitleBar()
 
-        ' The label is built from literals, not from the version constants, so it does not follow
-        ' them.
-        lblVersione.Text = CByte(1).ToString & "." & CByte(1).ToString & CByte(0).ToString
+        lblVersione.Text = SOFTWARE_VERSIONE_U.ToString & "." & SOFTWARE_VERSIONE_H.ToString & SOFTWARE_VERSIONE_L.ToString
 
         Is64bit = (IntPtr.Size = 8)
         If Is64bit Then
-            DATABASE_PROVIDER = "Provider = Microsoft.Jet.OLEDB.4.0;"
+            DATABASE_PROVIDER = DATABASE_PROVIDER_64
         Else
-            DATABASE_PROVIDER = "Provider = Microsoft.Jet.OLEDB.4.0;"
+            DATABASE_PROVIDER = DATABASE_PROVIDER_32
         End If
 
         ' At startup only the fade-in bit is set and opacity starts at 0. The first fade tick
@@ -523,10 +521,9 @@ FineTasto:
         ' the following code will fix minimize, close and maximize when form's FormBorderStyle is set to None
 
 
-        If m.Msg = &H5 Then
+        If m.Msg = WM_SIZE Then
 
-            ' &H5 is WM_SIZE. The window state is copied to the three buttons so they follow
-            ' minimize and maximize.
+            ' The window state is copied to the three buttons so they follow minimize and maximize.
             titleBar.CloseButton.SetValue(RadFormElement.FormWindowStateProperty, Me.WindowState)
             titleBar.MinimizeButton.SetValue(RadFormElement.FormWindowStateProperty, Me.WindowState)
             titleBar.MaximizeButton.SetValue(RadFormElement.FormWindowStateProperty, Me.WindowState)

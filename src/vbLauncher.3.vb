@@ -97,7 +97,7 @@ Partial Public Class vbLauncher
     'HANDSHAKING FIRMWARE PER RICONOSCIMENTO FIXTURE
     '=====================================
     'VARIABILI PER LA CLASSE DI MASTERIZZAZIONE DEL FIXTURE
-    Public AFS_L_Version As Byte = 16, AFS_H_Version As Byte = 1
+    Public AFS_L_Version As Byte = SOFTWARE_VERSIONE_REM_L, AFS_H_Version As Byte = SOFTWARE_VERSIONE_REM_H
     Public AFS_L_Fix_ID As Byte = 0, AFS_H_Fix_ID As Byte = 0
     Public AFS_Fix_DELAY As Byte = 0
     Public AFS_FLAG As Byte = 0
@@ -110,7 +110,7 @@ Partial Public Class vbLauncher
     'HANDSHAKING DEL FIXTURE FIRMWARE
     '=====================================
     'VARIABILI PER LA CLASSE SCHEDA CONTROLLER
-    Public AFR_L_Version As Byte = 16, AFR_H_Version As Byte = 1
+    Public AFR_L_Version As Byte = SOFTWARE_VERSIONE_REM_L, AFR_H_Version As Byte = SOFTWARE_VERSIONE_REM_H
     Public AFR_L_Fix_ID As Byte = 0, AFR_H_Fix_ID As Byte = 0 'DEL FIXTURE
     ''' <summary>
     ''' Bits 0 to 3 are set while E, R, W and Q are held and cleared on key up.

@@ -418,7 +418,7 @@ Partial Public Class vbLauncher
         SERIAL_DATA_Buffer_TX(6) = AFS_L_Version
         SERIAL_DATA_Buffer_TX(7) = AFS_H_Version
 
-        SERIAL_DATA_Buffer_TX(8) = 0
+        SERIAL_DATA_Buffer_TX(8) = AFS_Fix_DELAY
         SERIAL_DATA_Buffer_TX(9) = AFS_FLAG
 
 
@@ -693,7 +693,7 @@ Partial Public Class vbLauncher
     Public Sub ACCESS_ApriConnessione()
         ' Impostare in write! Accertarsi che il File non sia ReadOnly
 
-        Dim ACCESS_strConnection As String = DATABASE_PROVIDER & String.Concat("Data Source=", My.Application.Info.DirectoryPath, "\Fixtures.mdb;Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD;")
+        Dim ACCESS_strConnection As String = DATABASE_PROVIDER & String.Concat("Data Source=", My.Application.Info.DirectoryPath, "\", DATABASE_FILE, ";Jet OLEDB:Database Password=", DATABASE_PASSWORD, ";")
         Try
             ACCESS_Connection = New OleDbConnection(ACCESS_strConnection)
             ACCESS_Connection.Open()
