@@ -272,7 +272,7 @@ Partial Public Class vbLauncher
             ctrlDISPLAY.Set(2, False) 'Strato RESET
             ctrlDISPLAY.Set(3, False) 'Strato RESET
 
-            If (BitTest(ATR_FLAG, 0) = False) Then                 ' FLAGS7: b0 -> SHOW7  0 = SHOW_7SEG, 1 = SHOW_LCD
+            If (BitTest(ATR_FLAG, ATR_FLAG_Bit.ATR_FLAG_display_type) = False) Then                 ' FLAGS7: b0 -> SHOW7  0 = SHOW_7SEG, 1 = SHOW_LCD
                 ' Riceviamo una FULL
                 ' Carica il buffer display del segmento....
                 If (ATR_7SEG_01 < TabellaDisplay.Length) Then
@@ -325,7 +325,7 @@ Partial Public Class vbLauncher
                 End If
 
                 ' Disegna il nuovo FRAME 
-                If (BitTest(ATR_FLAG, 1) = True) Then                  'FLAGS7: b1 -> LCD_FRAME 0 = OK,  1 = FRAME CORROTTO
+                If (BitTest(ATR_FLAG, ATR_FLAG_Bit.ATR_FLAG_display_refresh) = True) Then                  'FLAGS7: b1 -> LCD_FRAME 0 = OK,  1 = FRAME CORROTTO
                     ctrlDISPLAY.Set(1, True)
                     Array.Copy(ATR_LCD_Data, 0, tmp_PixelLCD, 0, 1024)
                 End If
@@ -409,22 +409,22 @@ Partial Public Class vbLauncher
         AFS_L_Fix_ID = REMOTE_Fixture_ID
         AFS_H_Fix_ID = 0
 
-        SERIAL_DATA_Buffer_TX(0) = 33
-        SERIAL_DATA_Buffer_TX(1) = 80
-        SERIAL_DATA_Buffer_TX(2) = 10
-        SERIAL_DATA_Buffer_TX(3) = 0
-        SERIAL_DATA_Buffer_TX(4) = AFS_L_Fix_ID
-        SERIAL_DATA_Buffer_TX(5) = AFS_H_Fix_ID
-        SERIAL_DATA_Buffer_TX(6) = AFS_L_Version
-        SERIAL_DATA_Buffer_TX(7) = AFS_H_Version
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_START) = 33
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_TYPE) = 80
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_L_NBYTE) = 10
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_H_NBYTE) = 0
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_L_FIX_ID) = AFS_L_Fix_ID
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_H_FIX_ID) = AFS_H_Fix_ID
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_L_VERSION) = AFS_L_Version
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_H_VERSION) = AFS_H_Version
 
-        SERIAL_DATA_Buffer_TX(8) = AFS_Fix_DELAY
-        SERIAL_DATA_Buffer_TX(9) = AFS_FLAG
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_FIX_DELAY) = AFS_Fix_DELAY
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_FLAG) = AFS_FLAG
 
 
         SERIALE_Calcola_Checksum(SERIAL_DATA_Buffer_TX, 4, 6)
-        SERIAL_DATA_Buffer_TX(10) = SERIAL_Low_CHECK
-        SERIAL_DATA_Buffer_TX(11) = SERIAL_High_CHECK
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_L_CHECK) = SERIAL_Low_CHECK
+        SERIAL_DATA_Buffer_TX(AFS_OFFSET.AFS_H_CHECK) = SERIAL_High_CHECK
 
         ' Input still pending from an earlier exchange is discarded first, so a late reply is
         ' never taken as the answer to this request.
@@ -452,23 +452,23 @@ Partial Public Class vbLauncher
             commPORT.Read(SERIAL_DATA_Buffer_RX, 0, tmp_Reveiced)
             ' A reply is accepted only if it starts with 0, then 33, then the reply code for this
             ' request.
-            If (SERIAL_DATA_Buffer_RX(0) <> 0) Then
+            If (SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_RESET) <> 0) Then
                 Return False
             End If
 
-            If (SERIAL_DATA_Buffer_RX(1) <> 33) Then
+            If (SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_START) <> 33) Then
                 Return False
             End If
 
-            If (SERIAL_DATA_Buffer_RX(2) <> 81) Then
+            If (SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_TYPE) <> 81) Then
                 Return False
             End If
 
 
             Dim tmp_Len As UInt16
 
-            tmp_Len = SERIAL_DATA_Buffer_RX(3)
-            tmp_Len = tmp_Len Or ((CUShort(SERIAL_DATA_Buffer_RX(4)) << 8) And &HFF00)
+            tmp_Len = SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_L_NBYTE)
+            tmp_Len = tmp_Len Or ((CUShort(SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_H_NBYTE)) << 8) And &HFF00)
 
             ' The length field counts every received byte after the first three.
             If (tmp_Len <> (tmp_Reveiced - 3)) Then
@@ -480,29 +480,29 @@ Partial Public Class vbLauncher
 
             ' The checksum is read at fixed positions 12 and 13, so only a reply whose length
             ' field is 11 (14 bytes received) can match.
-            If (SERIAL_DATA_Buffer_RX(12) <> SERIAL_Low_CHECK) Then
+            If (SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_L_CHECK) <> SERIAL_Low_CHECK) Then
                 Return False
             End If
 
-            If (SERIAL_DATA_Buffer_RX(13) <> SERIAL_High_CHECK) Then
+            If (SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_H_CHECK) <> SERIAL_High_CHECK) Then
                 Return False
             End If
 
 
             ' PARITA DEL FIXTURE ID OK ?
-            If (SERIAL_DATA_Buffer_RX(6) <> 0) Then
+            If (SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_H_FIX_ID) <> 0) Then
                 Return False
             End If
 
-            If (SERIAL_DATA_Buffer_RX(5) <> AFS_L_Fix_ID) Then
+            If (SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_L_FIX_ID) <> AFS_L_Fix_ID) Then
                 Return False
             End If
 
             ' VERSIONE
-            ATS_L_Fix_PROD = SERIAL_DATA_Buffer_RX(7)
-            ATS_H_Fix_PROD = SERIAL_DATA_Buffer_RX(8)
-            ATS_L_Fix_VERS = SERIAL_DATA_Buffer_RX(9)
-            ATS_H_Fix_VERS = SERIAL_DATA_Buffer_RX(10)
+            ATS_L_Fix_PROD = SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_L_PRODUCT)
+            ATS_H_Fix_PROD = SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_H_PRODUCT)
+            ATS_L_Fix_VERS = SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_L_VERSION)
+            ATS_H_Fix_VERS = SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_H_VERSION)
 
 
         End If
@@ -519,32 +519,32 @@ Partial Public Class vbLauncher
         AFR_L_Fix_ID = REMOTE_Fixture_ID
         AFR_H_Fix_ID = 0
 
-        SERIAL_DATA_Buffer_TX(0) = 33
-        SERIAL_DATA_Buffer_TX(1) = 82
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_START) = 33
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_TYPE) = 82
         ' Arithmetic binds tighter than And and >>, so these two lines hold (AFR_EXG_Data_LEN +
         ' 14) as a little-endian length. With no extra data the length is 14, the checksum covers
         ' bytes 4 to 13 and is stored at 14 and 15, and 16 bytes are written.
-        SERIAL_DATA_Buffer_TX(2) = AFR_EXG_Data_LEN + 14 And &HFF
-        SERIAL_DATA_Buffer_TX(3) = (AFR_EXG_Data_LEN + 14 >> 8) And &HFF
-        SERIAL_DATA_Buffer_TX(4) = AFR_L_Fix_ID
-        SERIAL_DATA_Buffer_TX(5) = AFR_H_Fix_ID
-        SERIAL_DATA_Buffer_TX(6) = AFR_L_Version
-        SERIAL_DATA_Buffer_TX(7) = AFR_H_Version
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_L_NBYTE) = AFR_EXG_Data_LEN + 14 And &HFF
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_H_NBYTE) = (AFR_EXG_Data_LEN + 14 >> 8) And &HFF
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_L_FIX_ID) = AFR_L_Fix_ID
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_H_FIX_ID) = AFR_H_Fix_ID
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_L_VERSION) = AFR_L_Version
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_H_VERSION) = AFR_H_Version
 
-        SERIAL_DATA_Buffer_TX(8) = AFR_Fix_TASTI
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_FIX_TASTI) = AFR_Fix_TASTI
         ' Each packet uses up one count of COMM_ShowFix_TRIGGER and keeps flag bit 0 set until the
         ' count reaches zero.
         If (COMM_ShowFix_TRIGGER > 0) Then
             COMM_ShowFix_TRIGGER -= 1
-            AFR_FLAG = BitSet(AFR_FLAG, 0)
+            AFR_FLAG = BitSet(AFR_FLAG, AFR_FLAG_Bit.AFR_FLAG_show_fix)
         Else
-            AFR_FLAG = BitClear(AFR_FLAG, 0)
+            AFR_FLAG = BitClear(AFR_FLAG, AFR_FLAG_Bit.AFR_FLAG_show_fix)
         End If
-        SERIAL_DATA_Buffer_TX(9) = AFR_FLAG
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_FLAG) = AFR_FLAG
 
-        SERIAL_DATA_Buffer_TX(10) = AFR_EXG_Data_OFF
-        SERIAL_DATA_Buffer_TX(11) = AFR_EXG_Data_LEN
-        SERIAL_DATA_Buffer_TX(12) = AFR_EXG_Data_TYP
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_EXG_DATA_OFF) = AFR_EXG_Data_OFF
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_EXG_DATA_LEN) = AFR_EXG_Data_LEN
+        SERIAL_DATA_Buffer_TX(AFR_OFFSET.AFR_EXG_DATA_TYP) = AFR_EXG_Data_TYP
         ' The extra data goes at AFR_EXG_Data_OFF, so the offset must not overlap bytes 0 to 12
         ' and must leave room for the two checksum bytes at AFR_EXG_Data_LEN + 14.
         Array.Copy(AFR_EXG_Data_BUF, 0, SERIAL_DATA_Buffer_TX, AFR_EXG_Data_OFF, AFR_EXG_Data_LEN)
@@ -573,23 +573,23 @@ Partial Public Class vbLauncher
             End If
 
             commPORT.Read(SERIAL_DATA_Buffer_RX, 0, tmp_Reveiced)
-            If (SERIAL_DATA_Buffer_RX(0) <> 0) Then
+            If (SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_RESET) <> 0) Then
                 Return False
             End If
 
-            If (SERIAL_DATA_Buffer_RX(1) <> 33) Then
+            If (SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_START) <> 33) Then
                 Return False
             End If
 
-            If (SERIAL_DATA_Buffer_RX(2) <> 83) Then
+            If (SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_TYPE) <> 83) Then
                 Return False
             End If
 
 
             Dim tmp_Len As UInt16
 
-            tmp_Len = SERIAL_DATA_Buffer_RX(3)
-            tmp_Len = tmp_Len Or ((CUShort(SERIAL_DATA_Buffer_RX(4)) << 8) And &HFF00)
+            tmp_Len = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_L_NBYTE)
+            tmp_Len = tmp_Len Or ((CUShort(SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_H_NBYTE)) << 8) And &HFF00)
 
             If (tmp_Len <> (tmp_Reveiced - 3)) Then
                 Return False
@@ -608,52 +608,52 @@ Partial Public Class vbLauncher
 
 
             ' PARITA DEL FIXTURE ID OK ?
-            If (SERIAL_DATA_Buffer_RX(6) <> 0) Then
+            If (SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_H_FIX_ID) <> 0) Then
                 Return False
             End If
 
-            If (SERIAL_DATA_Buffer_RX(5) <> AFR_L_Fix_ID) Then
+            If (SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_L_FIX_ID) <> AFR_L_Fix_ID) Then
                 Return False
             End If
 
             ' VERSIONE
-            ATR_L_Fix_PROD = SERIAL_DATA_Buffer_RX(7)
-            ATR_H_Fix_PROD = SERIAL_DATA_Buffer_RX(8)
-            ATR_L_Fix_VERS = SERIAL_DATA_Buffer_RX(9)
-            ATR_H_Fix_VERS = SERIAL_DATA_Buffer_RX(10)
+            ATR_L_Fix_PROD = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_L_PRODUCT)
+            ATR_H_Fix_PROD = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_H_PRODUCT)
+            ATR_L_Fix_VERS = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_L_VERSION)
+            ATR_H_Fix_VERS = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_H_VERSION)
 
-            ATR_L_Fix_ID = SERIAL_DATA_Buffer_RX(5)
-            ATR_H_Fix_ID = SERIAL_DATA_Buffer_RX(6)
+            ATR_L_Fix_ID = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_L_FIX_ID)
+            ATR_H_Fix_ID = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_H_FIX_ID)
 
-            ATR_L_Fix_DMX = SERIAL_DATA_Buffer_RX(11)
-            ATR_H_Fix_DMX = SERIAL_DATA_Buffer_RX(12)
+            ATR_L_Fix_DMX = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_L_DMX)
+            ATR_H_Fix_DMX = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_H_DMX)
 
-            ATR_FLAG = SERIAL_DATA_Buffer_RX(13)
+            ATR_FLAG = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_FLAG)
 
-            ATR_EXG_Data_LEN = SERIAL_DATA_Buffer_RX(15)
-            ATR_EXG_Data_TYP = SERIAL_DATA_Buffer_RX(16)
-            ATR_EXG_Data_FLG = SERIAL_DATA_Buffer_RX(17)
+            ATR_EXG_Data_LEN = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_EXG_DATA_LEN)
+            ATR_EXG_Data_TYP = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_EXG_DATA_TYP)
+            ATR_EXG_Data_FLG = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_EXG_DATA_FLG)
 
-            Array.Copy(SERIAL_DATA_Buffer_RX, 18, ATR_EXG_Data_BUF, 0, ATR_EXG_Data_LEN)
+            Array.Copy(SERIAL_DATA_Buffer_RX, ATR_OFFSET.ATR_EXG_DATA_BUF, ATR_EXG_Data_BUF, 0, ATR_EXG_Data_LEN)
 
             ' The four digit bytes arrive in reverse order, so the last of them is digit 01. Their
             ' position moves with ATR_EXG_Data_LEN, and so do the backlight, the LCD index and the
             ' LCD data.
-            ATR_7SEG_04 = SERIAL_DATA_Buffer_RX(18 + ATR_EXG_Data_LEN)
-            ATR_7SEG_03 = SERIAL_DATA_Buffer_RX(18 + ATR_EXG_Data_LEN + 1)
-            ATR_7SEG_02 = SERIAL_DATA_Buffer_RX(18 + ATR_EXG_Data_LEN + 2)
-            ATR_7SEG_01 = SERIAL_DATA_Buffer_RX(18 + ATR_EXG_Data_LEN + 3)
+            ATR_7SEG_04 = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_EXG_DATA_BUF + ATR_EXG_Data_LEN)
+            ATR_7SEG_03 = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_EXG_DATA_BUF + ATR_EXG_Data_LEN + 1)
+            ATR_7SEG_02 = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_EXG_DATA_BUF + ATR_EXG_Data_LEN + 2)
+            ATR_7SEG_01 = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_EXG_DATA_BUF + ATR_EXG_Data_LEN + 3)
 
-            ATR_LCD_Light = SERIAL_DATA_Buffer_RX(18 + ATR_EXG_Data_LEN + 4)
+            ATR_LCD_Light = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_EXG_DATA_BUF + ATR_EXG_Data_LEN + 4)
 
-            ATR_LCD_Index = SERIAL_DATA_Buffer_RX(18 + ATR_EXG_Data_LEN + 5)
+            ATR_LCD_Index = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_EXG_DATA_BUF + ATR_EXG_Data_LEN + 5)
             ' An index of 0 blanks the image. Indexes 1 to 4 each fill one 256-byte quarter of the
             ' 1024-byte image, so index 3 lands at offset 512. Larger indexes leave the image as
             ' it was.
             If (ATR_LCD_Index = 0) Then
                 Array.Clear(ATR_LCD_Data, 0, ATR_LCD_Data.Length)
             ElseIf (ATR_LCD_Index < 5) Then
-                Array.Copy(SERIAL_DATA_Buffer_RX, (18 + ATR_EXG_Data_LEN + 6), ATR_LCD_Data, (ATR_LCD_Index - 1) * 256, 256)
+                Array.Copy(SERIAL_DATA_Buffer_RX, (ATR_OFFSET.ATR_EXG_DATA_BUF + ATR_EXG_Data_LEN + 6), ATR_LCD_Data, (ATR_LCD_Index - 1) * 256, 256)
             End If
 
         End If
