@@ -25,7 +25,7 @@ Partial Public Class vbLauncher
             ' Decimal keeps the 0.05 steps exact, so 19 ticks from 0 reach exactly 0.95 and the
             ' equality tests work. The jump to 0.99 is what the stop test below waits for. Without
             ' it the value would pass 1.00 and the fade would never end.
-            If Convert.ToDouble(My_Opacity) = 0.95 Then My_Opacity = 0.99D
+            If My_Opacity = 0.95D Then My_Opacity = 0.99D
             Me.Opacity = My_Opacity
 
             If My_Opacity = 0.99D Then
@@ -275,8 +275,6 @@ Partial Public Class vbLauncher
             ' Only devices whose DeviceID contains this string are used. Each match reconfigures
             ' the same commPORT, so the last match wins.
             If port("DeviceID").ToString.Contains("FTDIBUS\VID_0403+PID_6015") Then
-                Dim temp_ComPort As String = port("Name").ToString
-
                 ' commPORT must already exist. If it is Nothing, no port is opened,
                 ' SERIAL_Port_Open stays False and the failure message is shown.
                 If Not commPORT Is Nothing Then
@@ -285,7 +283,7 @@ Partial Public Class vbLauncher
                     ' The name must have exactly 17 characters before the port name. For "USB
                     ' Serial Port (COM3)" this drops "USB Serial Port (", and Trim removes ")",
                     ' leaving "COM3".
-                    commPORT.PortName = temp_ComPort.Substring(17).Trim(")")
+                    commPORT.PortName = port("Name").ToString.Substring(17).Trim(")")
                     commPORT.ReadBufferSize = 1024
                     commPORT.WriteBufferSize = 1024
                     ' At 8 data bits, 2 stop bits and no parity, each byte takes 11 bit times.
@@ -593,7 +591,7 @@ FineTasto:
 
         ' The page slides from offset 0 to minus the panorama width. The frame count is 8000 /
         ' form width, so a 642-pixel form gives Fix(12.46) = 12 frames.
-        Dim settings As New AnimatedPropertySetting(RadElement.PositionOffsetProperty, SizeF.Empty, New SizeF(-radPanorama.Width, 0), CInt(Fix(8000 / Me.Width)), 10)
+        Dim settings As New AnimatedPropertySetting(RadElement.PositionOffsetProperty, SizeF.Empty, New SizeF(-radPanorama.Width, 0), Fix(8000 / Me.Width), 10)
         AddHandler settings.AnimationFinished, AddressOf OnExampleClosed
         settings.ApplyValue(examplePage)
 

@@ -192,8 +192,8 @@ Partial Public Class vbLauncher
         Dim _intensità As Integer = 100
         ' The alpha is 55 + 100 * 2 = 255, fully opaque. It stays within 0..255 only while
         ' _intensità is 100 or less.
-        Dim ColorPixelON As Color = Color.FromArgb(CInt(55 + _intensità * 2), 200, 200, 200)
-        Dim ColorPixelOFF As Color = Color.FromArgb(CInt(55 + _intensità * 2), 0, 0, 200)
+        Dim ColorPixelON As Color = Color.FromArgb(55 + _intensità * 2, 200, 200, 200)
+        Dim ColorPixelOFF As Color = Color.FromArgb(55 + _intensità * 2, 0, 0, 200)
 
         Dim G As Byte
         Dim coordinateX As Integer
@@ -211,7 +211,7 @@ Partial Public Class vbLauncher
                 ' Each byte row is 8 pixels tall, hence the factor 8.
                 coordinateY = cnty * 8 * PixelDimension
 
-                G = CByte(PixelLCD(cnty * 128 + cntx))
+                G = PixelLCD(cnty * 128 + cntx)
 
                 myBrush.Color = ColorPixelOFF
                 If (G And &H1) = &H1 Then
@@ -281,11 +281,11 @@ Partial Public Class vbLauncher
     Private Sub btnMENU_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnMENU.MouseDown
         ' AFR_Fix_TASTI holds the simulated front-panel buttons as bits: 0 MENO, 1 PIU, 2 ENTER, 3
         ' MENU. A bit stays set only while the mouse button is held down.
-        AFR_Fix_TASTI = CByte(BitSet(AFR_Fix_TASTI, 3))
+        AFR_Fix_TASTI = BitSet(AFR_Fix_TASTI, 3)
     End Sub
 
     Private Sub btnMENU_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnMENU.MouseUp
-        AFR_Fix_TASTI = CByte(BitClear(AFR_Fix_TASTI, 3))
+        AFR_Fix_TASTI = BitClear(AFR_Fix_TASTI, 3)
     End Sub
 
     ''' <summary>
@@ -293,43 +293,43 @@ Partial Public Class vbLauncher
     ''' outside its control does not stay pressed.
     ''' </summary>
     Private Sub btnMENU_LostFocus(sender As Object, e As System.EventArgs) Handles btnMENU.LostFocus
-        AFR_Fix_TASTI = CByte(BitClear(AFR_Fix_TASTI, 3))
+        AFR_Fix_TASTI = BitClear(AFR_Fix_TASTI, 3)
     End Sub
 
     Private Sub btnENTER_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnENTER.MouseDown
-        AFR_Fix_TASTI = CByte(BitSet(AFR_Fix_TASTI, 2))
+        AFR_Fix_TASTI = BitSet(AFR_Fix_TASTI, 2)
     End Sub
 
     Private Sub btnENTER_MouseLeave(sender As Object, e As System.EventArgs) Handles btnENTER.MouseLeave
-        AFR_Fix_TASTI = CByte(BitClear(AFR_Fix_TASTI, 2))
+        AFR_Fix_TASTI = BitClear(AFR_Fix_TASTI, 2)
     End Sub
 
     Private Sub btnENTER_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnENTER.MouseUp
-        AFR_Fix_TASTI = CByte(BitClear(AFR_Fix_TASTI, 2))
+        AFR_Fix_TASTI = BitClear(AFR_Fix_TASTI, 2)
     End Sub
 
     Private Sub btnMENO_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnMENO.MouseDown
-        AFR_Fix_TASTI = CByte(BitSet(AFR_Fix_TASTI, 0))
+        AFR_Fix_TASTI = BitSet(AFR_Fix_TASTI, 0)
     End Sub
 
     Private Sub btnMENO_MouseLeave(sender As Object, e As System.EventArgs) Handles btnMENO.MouseLeave
-        AFR_Fix_TASTI = CByte(BitClear(AFR_Fix_TASTI, 0))
+        AFR_Fix_TASTI = BitClear(AFR_Fix_TASTI, 0)
     End Sub
 
     Private Sub btnMENO_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnMENO.MouseUp
-        AFR_Fix_TASTI = CByte(BitClear(AFR_Fix_TASTI, 0))
+        AFR_Fix_TASTI = BitClear(AFR_Fix_TASTI, 0)
     End Sub
 
     Private Sub btnPIU_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnPIU.MouseDown
-        AFR_Fix_TASTI = CByte(BitSet(AFR_Fix_TASTI, 1))
+        AFR_Fix_TASTI = BitSet(AFR_Fix_TASTI, 1)
     End Sub
 
     Private Sub btnPIU_MouseLeave(sender As Object, e As System.EventArgs) Handles btnPIU.MouseLeave
-        AFR_Fix_TASTI = CByte(BitClear(AFR_Fix_TASTI, 1))
+        AFR_Fix_TASTI = BitClear(AFR_Fix_TASTI, 1)
     End Sub
 
     Private Sub btnPIU_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnPIU.MouseUp
-        AFR_Fix_TASTI = CByte(BitClear(AFR_Fix_TASTI, 1))
+        AFR_Fix_TASTI = BitClear(AFR_Fix_TASTI, 1)
     End Sub
 
     '#################################################################################################################################
@@ -380,7 +380,7 @@ Partial Public Class vbLauncher
             ctrlDISPLAY.Set(5, False)
             ' A scan always starts from fixture 1 with an empty result buffer. Bit 1 of ctrlCOMM
             ' stays on while the scan runs.
-            REMOTE_Fixture_ID = CByte(1)
+            REMOTE_Fixture_ID = 1
             REMOTE_Fixture_SCAN = 0
             Array.Clear(REMOTE_Fixture_BUFFER, 0, REMOTE_Fixture_BUFFER.Length)
             ctrlCOMM.Set(1, True)
@@ -400,7 +400,7 @@ Partial Public Class vbLauncher
             ctrlDISPLAY.Set(3, False)
             ctrlDISPLAY.Set(5, False)
             ' If no fixture was reached yet, this falls back to 1, so the selected ID is not 0.
-            If REMOTE_Fixture_SCAN = 0 Then REMOTE_Fixture_SCAN = CByte(1)
+            If REMOTE_Fixture_SCAN = 0 Then REMOTE_Fixture_SCAN = 1
             REMOTE_Fixture_ID = REMOTE_Fixture_SCAN
             ctrlCOMM.Set(1, False)
             btnSCAN.Text = "START SCAN" 'STRING LINGUA INGLESE

@@ -352,18 +352,14 @@ Partial Public Class vbLauncher
                 lblFIX_Channel.Text = ACCESS_DataSet.Tables("Tabella").Rows(0).Item("CanaliDMX").ToString
 
                 Dim tmp_Version As String = "v."
-                Dim tmp_String As String
                 ' The version is written as three digits: the low nibble of the high byte, then
                 ' both nibbles of the low byte. High 01h and low 23h give "v.123"; a nibble of 10
                 ' or more prints two digits.
-                tmp_String = (ATR_H_Fix_VERS And &HF).ToString
-                tmp_Version = tmp_Version & tmp_String
+                tmp_Version = tmp_Version & (ATR_H_Fix_VERS And &HF).ToString
 
-                tmp_String = ((ATR_L_Fix_VERS And &HF0) >> 4).ToString
-                tmp_Version = tmp_Version & tmp_String
+                tmp_Version = tmp_Version & ((ATR_L_Fix_VERS And &HF0) >> 4).ToString
 
-                tmp_String = (ATR_L_Fix_VERS And &HF).ToString
-                tmp_Version = tmp_Version & tmp_String
+                tmp_Version = tmp_Version & (ATR_L_Fix_VERS And &HF).ToString
 
                 lblFIX_Version.Text = tmp_Version
 
@@ -727,12 +723,9 @@ Partial Public Class vbLauncher
     ''' </summary>
     Public Function ACCESS_CaricaDatiFixture(ByVal ProductID As Integer) As Boolean
         Try
-            Dim CommandText As String
-            CommandText = "SELECT * FROM Fixtures WHERE Product_Code = ?"
-
             ACCESS_Command = New OleDbCommand
             ACCESS_Command.CommandType = CommandType.Text
-            ACCESS_Command.CommandText = CommandText
+            ACCESS_Command.CommandText = "SELECT * FROM Fixtures WHERE Product_Code = ?"
             ACCESS_Command.Parameters.AddWithValue("@Product_Code", ProductID)
             ACCESS_Command.Connection = ACCESS_Connection
 
@@ -755,12 +748,9 @@ Partial Public Class vbLauncher
     End Function
     Public Function ACCESS_CaricaDatiLinks() As Boolean
         Try
-            Dim CommandText As String
-            CommandText = "SELECT * FROM Links"
-
             ACCESS_Command = New OleDbCommand
             ACCESS_Command.CommandType = CommandType.Text
-            ACCESS_Command.CommandText = CommandText
+            ACCESS_Command.CommandText = "SELECT * FROM Links"
             ACCESS_Command.Connection = ACCESS_Connection
 
             ACCESS_DataAdapter = New OleDbDataAdapter()
