@@ -113,7 +113,7 @@ Partial Public Class vbLauncher
         radPanorama.ScrollingBackground = True
         radPanorama.PanelImage = My.Resources.bg_pattern
         radPanorama.PanoramaElement.BackgroundImagePrimitive.ImageLayout = ImageLayout.Tile
-        AddHandler radPanorama.SizeChanged, AddressOf radTilePanel1_SizeChanged
+        AddHandler radPanorama.SizeChanged, AddressOf radPanorama_SizeChanged
         radPanorama.ScrollBarAlignment = HorizontalScrollAlignment.Bottom
         radPanorama.ScrollBarThickness = 5
         radPanorama.PanoramaElement.GradientStyle = GradientStyles.Solid
@@ -221,7 +221,7 @@ Partial Public Class vbLauncher
         AddHandler titleBar.MaximizeRestore, AddressOf titleBar_MaximizeRestore
 
 
-        AddHandler radPanorama.PanoramaElement.PanGesture, AddressOf radTilePanel1_PanGesture
+        AddHandler radPanorama.PanoramaElement.PanGesture, AddressOf radPanorama_PanGesture
         radPanorama.PanoramaElement.Children.Add(titleBar)
     End Sub
 
@@ -230,7 +230,7 @@ Partial Public Class vbLauncher
     Protected Overrides Sub OnShown(ByVal e As EventArgs)
         ' The background is recomputed once the form has its shown size. The loop is skipped while
         ' exampleControls is Nothing.
-        radTilePanel1_SizeChanged(Me, EventArgs.Empty)
+        radPanorama_SizeChanged(Me, EventArgs.Empty)
 
         If exampleControls IsNot Nothing Then
             For Each item As KeyValuePair(Of String, UserControl) In exampleControls
@@ -451,7 +451,7 @@ FineTasto:
 
 #Region " Navigation animation "
 
-    Private Sub radTilePanel1_PanGesture(ByVal sender As Object, ByVal e As PanGestureEventArgs)
+    Private Sub radPanorama_PanGesture(ByVal sender As Object, ByVal e As PanGestureEventArgs)
         If e.IsBegin Then
             ' The form moves only when the pan starts inside the custom title bar. Other pans are
             ' marked unhandled.
@@ -471,7 +471,7 @@ FineTasto:
         End If
     End Sub
 
-    Private Sub radTilePanel1_SizeChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub radPanorama_SizeChanged(ByVal sender As Object, ByVal e As EventArgs)
         ' The background is the panorama width plus a quarter of the scroll range beyond it, at
         ' least 1 pixel more. For example, width 642 and a maximum of 1442 give 642 + 200 = 842.
         Dim imageWidth As Integer = radPanorama.Width + Math.Max(CInt((radPanorama.PanoramaElement.ScrollBar.Maximum - radPanorama.Width) / 4), 1)

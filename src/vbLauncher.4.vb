@@ -98,7 +98,7 @@ Partial Public Class vbLauncher
         Me.panelMAP.Visible = True
     End Sub
 
-    Private Sub radTile_LINKS_Click(sender As Object, e As EventArgs) Handles radTile_SERVICE.Click
+    Private Sub radTile_SERVICE_Click(sender As Object, e As EventArgs) Handles radTile_SERVICE.Click
         currentExample = "Service Links"
         headerLabel.Text = "Service Links"
         backButton.Visibility = Telerik.WinControls.ElementVisibility.Visible

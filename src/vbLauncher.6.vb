@@ -435,17 +435,17 @@ Partial Public Class vbLauncher
         ' next ReadExisting.
         Thread.Sleep(20)
 
-        Dim tmp_Reveiced As Integer
+        Dim tmp_Received As Integer
 
-        tmp_Reveiced = commPORT.BytesToRead
-        If (tmp_Reveiced = 0) Then
+        tmp_Received = commPORT.BytesToRead
+        If (tmp_Received = 0) Then
             Return False
         Else
-            If (tmp_Reveiced > SERIAL_DATA_Buffer_RX.Length) Then
-                tmp_Reveiced = SERIAL_DATA_Buffer_RX.Length
+            If (tmp_Received > SERIAL_DATA_Buffer_RX.Length) Then
+                tmp_Received = SERIAL_DATA_Buffer_RX.Length
             End If
 
-            commPORT.Read(SERIAL_DATA_Buffer_RX, 0, tmp_Reveiced)
+            commPORT.Read(SERIAL_DATA_Buffer_RX, 0, tmp_Received)
             ' A reply is accepted only if it starts with 0, then 33, then the reply code for this
             ' request.
             If (SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_RESET) <> 0) Then
@@ -467,7 +467,7 @@ Partial Public Class vbLauncher
             tmp_Len = tmp_Len Or ((CUShort(SERIAL_DATA_Buffer_RX(ATS_OFFSET.ATS_H_NBYTE)) << 8) And &HFF00)
 
             ' The length field counts every received byte after the first three.
-            If (tmp_Len <> (tmp_Reveiced - 3)) Then
+            If (tmp_Len <> (tmp_Received - 3)) Then
                 Return False
             End If
 
@@ -558,17 +558,17 @@ Partial Public Class vbLauncher
         commPORT.Write(SERIAL_DATA_Buffer_TX, 0, (AFR_EXG_Data_LEN + 16))
         Thread.Sleep(30)
 
-        Dim tmp_Reveiced As Integer
+        Dim tmp_Received As Integer
 
-        tmp_Reveiced = commPORT.BytesToRead
-        If (tmp_Reveiced = 0) Then
+        tmp_Received = commPORT.BytesToRead
+        If (tmp_Received = 0) Then
             Return False
         Else
-            If (tmp_Reveiced > SERIAL_DATA_Buffer_RX.Length) Then
-                tmp_Reveiced = SERIAL_DATA_Buffer_RX.Length
+            If (tmp_Received > SERIAL_DATA_Buffer_RX.Length) Then
+                tmp_Received = SERIAL_DATA_Buffer_RX.Length
             End If
 
-            commPORT.Read(SERIAL_DATA_Buffer_RX, 0, tmp_Reveiced)
+            commPORT.Read(SERIAL_DATA_Buffer_RX, 0, tmp_Received)
             If (SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_RESET) <> 0) Then
                 Return False
             End If
@@ -587,7 +587,7 @@ Partial Public Class vbLauncher
             tmp_Len = SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_L_NBYTE)
             tmp_Len = tmp_Len Or ((CUShort(SERIAL_DATA_Buffer_RX(ATR_OFFSET.ATR_H_NBYTE)) << 8) And &HFF00)
 
-            If (tmp_Len <> (tmp_Reveiced - 3)) Then
+            If (tmp_Len <> (tmp_Received - 3)) Then
                 Return False
             End If
 
