@@ -1,5 +1,5 @@
-''' <summary>One test a job of the launcher, run through the form as the program joins it, with the
-''' device stand-in on a pty; then the rules the jobs rest on.</summary>
+''' <summary>One test for each thing the launcher does, run through the form as the program wires
+''' it, with the device stand-in on a pty; then the rules those rest on.</summary>
 Public Class LauncherTests
 
     Private Shared Function Digits(f As vbLauncher) As Byte()
